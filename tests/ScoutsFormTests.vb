@@ -5,7 +5,7 @@ Imports Xunit
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Drives the program's own form as a user would, one test a job.
+''' Drives the program's own form as a user would.
 ''' </summary>
 Public Class ScoutsFormTests
     Implements IDisposable
